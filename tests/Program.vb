@@ -1,5 +1,3 @@
-Imports System.Collections.Generic
-Imports System.Linq
 Imports ZenControl.My
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -66,15 +64,15 @@ Module Program
     ''' </summary>
     Function Start(ParamArray steps() As Action) As Boolean
         Dim running As Boolean
-        Dim failure As Exception = Nothing
-        Dim pending As New Queue(Of Action)(steps)
+        failure = Nothing
+        pending = New Queue(Of Action)(steps)
         pending.Enqueue(Sub()
                             running = True
                             MyProject.Forms.frmMain.Close()
                         End Sub)
         Dim thread As New Threading.Thread(Sub()
                                                Try
-                                                   RunLater(pending, Function() failure, Sub(ex) failure = ex)
+                                                   RunLater()
                                                    MyProject.Application.Run(New String() {})
                                                Catch ex As Exception
                                                    failure = ex
@@ -88,24 +86,28 @@ Module Program
         Return running
     End Function
 
+    Private pending As Queue(Of Action)
+    Private failure As Exception
+
     ''' <summary>
     ''' The next step's timer starts before this step runs, so that it ticks inside a dialog this
     ''' step opens. After a failure each tick closes the top window until the program ends.
     ''' </summary>
-    Private Sub RunLater(ByVal pending As Queue(Of Action), ByVal failure As Func(Of Exception), ByVal fail As Action(Of Exception))
+    Private Sub RunLater()
         Dim timer As New Timer With {.Interval = 150}
         AddHandler timer.Tick, Sub()
                                    timer.Dispose()
-                                   If failure() IsNot Nothing Then
-                                       RunLater(pending, failure, fail)
-                                       If Windows.Forms.Application.OpenForms.Count = 0 Then Windows.Forms.Application.ExitThread() Else Windows.Forms.Application.OpenForms(Windows.Forms.Application.OpenForms.Count - 1).Close()
+                                   Dim open = Windows.Forms.Application.OpenForms
+                                   If failure IsNot Nothing Then
+                                       RunLater()
+                                       If open.Count = 0 Then Windows.Forms.Application.ExitThread() Else open(open.Count - 1).Close()
                                    ElseIf pending.Count > 0 Then
                                        Dim stepNow = pending.Dequeue()
-                                       RunLater(pending, failure, fail)
+                                       RunLater()
                                        Try
                                            stepNow()
                                        Catch ex As Exception
-                                           fail(ex)
+                                           failure = ex
                                        End Try
                                    End If
                                End Sub
