@@ -47,8 +47,8 @@ Public Class frmOptions
     ''' are inclusive, so 1023 and 65535 both pass.
     ''' </summary>
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
-        'Validate port is numeric
-        If Not IsNumeric(txbPort.Text) Then
+        'Validate port is numeric and whole
+        If Not IsNumeric(txbPort.Text) OrElse txbPort.Text Mod 1 <> 0 Then
             MsgBox("VNC Port number must be an integer between 1023 and 65535")
             Exit Sub
         End If

@@ -91,7 +91,7 @@ Public Class JobTests
     Public Sub OkKeepsTheDialogOpenUnlessThePortIsFrom1023To65535()
         NewWorkingDirectory(Config(Defaults))
         Dim steps As New List(Of Action) From {AddressOf ClickOptions}
-        For Each port In {"abc", "1022", "65536"}
+        For Each port In {"abc", "1022", "65536", "5900.5"}
             steps.Add(Sub() PressOK(port))
             steps.Add(Sub()
                           Dim message = Windows.Forms.Application.OpenForms(Windows.Forms.Application.OpenForms.Count - 1)
@@ -105,7 +105,7 @@ Public Class JobTests
                         AddressOf ClickOptions,
                         Sub() PressOK("65535"),
                         Sub() Assert.False(MyProject.Forms.frmOptions.Visible)})
-        Start(steps.ToArray())
+        Assert.True(Start(steps.ToArray()))
     End Sub
 
     <Fact>
