@@ -1,4 +1,3 @@
-Imports System.Collections.Generic
 Imports ZenControl.My
 
 ''' <summary>
@@ -52,37 +51,37 @@ Public Class JobTests
     Public Sub OptionsShowsTheLoadedValuesAndTheTrackBarsMoveTheirLabels()
         NewWorkingDirectory(Config(Edited))
         Dim onScroll = GetType(TrackBar).GetMethod("OnScroll", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-        Start(AddressOf ClickOptions,
-              Sub()
-                  With MyProject.Forms.frmOptions
-                      Assert.Equal(Edited, Options())
-                      Assert.Equal("Poll Interval: 1500 MS", .lblPollInterval.Text)
-                      Assert.Equal("Ping Timeout: 700 MS", .lblPingTimeout.Text)
-                      Assert.Equal("Ping client before attempting connection.", .ttpOptions.GetToolTip(.chkPing))
-                      .tkbPollInterval.Value = 300
-                      onScroll.Invoke(.tkbPollInterval, {EventArgs.Empty})
-                      .tkbPingTimeout.Value = 900
-                      onScroll.Invoke(.tkbPingTimeout, {EventArgs.Empty})
-                      Assert.Equal("Poll Interval: 300 MS", .lblPollInterval.Text)
-                      Assert.Equal("Ping Timeout: 900 MS", .lblPingTimeout.Text)
-                      .cmdCancel.PerformClick()
-                  End With
-              End Sub)
+        Assert.True(Start(AddressOf ClickOptions,
+                          Sub()
+                              With MyProject.Forms.frmOptions
+                                  Assert.Equal(Edited, Options())
+                                  Assert.Equal("Poll Interval: 1500 MS", .lblPollInterval.Text)
+                                  Assert.Equal("Ping Timeout: 700 MS", .lblPingTimeout.Text)
+                                  Assert.Equal("Ping client before attempting connection.", .ttpOptions.GetToolTip(.chkPing))
+                                  .tkbPollInterval.Value = 300
+                                  onScroll.Invoke(.tkbPollInterval, {EventArgs.Empty})
+                                  .tkbPingTimeout.Value = 900
+                                  onScroll.Invoke(.tkbPingTimeout, {EventArgs.Empty})
+                                  Assert.Equal("Poll Interval: 300 MS", .lblPollInterval.Text)
+                                  Assert.Equal("Ping Timeout: 900 MS", .lblPingTimeout.Text)
+                                  .cmdCancel.PerformClick()
+                              End With
+                          End Sub))
     End Sub
 
     <Fact>
     Public Sub OkSavesTheEditsAndTheNextStartLoadsThem()
         NewWorkingDirectory(Config(Defaults, "host-b", "host-a"))
-        Start(AddressOf ClickOptions,
-              Sub()
-                  Edit(Edited)
-                  MyProject.Forms.frmOptions.cmdOK.PerformClick()
-              End Sub)
+        Assert.True(Start(AddressOf ClickOptions,
+                          Sub()
+                              Edit(Edited)
+                              MyProject.Forms.frmOptions.cmdOK.PerformClick()
+                          End Sub))
         Dim loaded As String() = Nothing, listed As String() = Nothing
-        Start(Sub()
-                  loaded = Options()
-                  listed = Addresses()
-              End Sub)
+        Assert.True(Start(Sub()
+                              loaded = Options()
+                              listed = Addresses()
+                          End Sub))
         Assert.Equal(Edited, loaded)
         Assert.Equal({"host-b", "host-a"}, listed)
     End Sub
@@ -112,20 +111,20 @@ Public Class JobTests
     Public Sub CancelPutsBackTheValuesTheDialogOpenedWithAlsoAfterAnOk()
         NewWorkingDirectory(Config(Defaults))
         Dim restored As String() = Nothing, label As String = Nothing
-        Start(AddressOf ClickOptions,
-              Sub()
-                  Edit(Edited)
-                  MyProject.Forms.frmOptions.cmdOK.PerformClick()
-              End Sub,
-              AddressOf ClickOptions,
-              Sub()
-                  Edit(Defaults)
-                  MyProject.Forms.frmOptions.cmdCancel.PerformClick()
-              End Sub,
-              Sub()
-                  restored = Options()
-                  label = MyProject.Forms.frmOptions.lblPollInterval.Text
-              End Sub)
+        Assert.True(Start(AddressOf ClickOptions,
+                          Sub()
+                              Edit(Edited)
+                              MyProject.Forms.frmOptions.cmdOK.PerformClick()
+                          End Sub,
+                          AddressOf ClickOptions,
+                          Sub()
+                              Edit(Defaults)
+                              MyProject.Forms.frmOptions.cmdCancel.PerformClick()
+                          End Sub,
+                          Sub()
+                              restored = Options()
+                              label = MyProject.Forms.frmOptions.lblPollInterval.Text
+                          End Sub))
         Assert.Equal(Edited, restored)
         Assert.Equal("Poll Interval: 1500 MS", label)
     End Sub
@@ -134,13 +133,13 @@ Public Class JobTests
     Public Sub ClearConnectionsEmptiesTheListAtOnceAndCancelKeepsItEmpty()
         NewWorkingDirectory(Config(Defaults, "host-b", "host-a"))
         Dim afterClear, afterCancel As Integer
-        Start(AddressOf ClickOptions,
-              Sub()
-                  MyProject.Forms.frmOptions.cmdClear.PerformClick()
-                  afterClear = Addresses().Length
-                  MyProject.Forms.frmOptions.cmdCancel.PerformClick()
-              End Sub,
-              Sub() afterCancel = Addresses().Length)
+        Assert.True(Start(AddressOf ClickOptions,
+                          Sub()
+                              MyProject.Forms.frmOptions.cmdClear.PerformClick()
+                              afterClear = Addresses().Length
+                              MyProject.Forms.frmOptions.cmdCancel.PerformClick()
+                          End Sub,
+                          Sub() afterCancel = Addresses().Length))
         Assert.Equal(0, afterClear)
         Assert.Equal(0, afterCancel)
         Assert.DoesNotContain("<Client>", IO.File.ReadAllText("config.xml"))
@@ -149,20 +148,20 @@ Public Class JobTests
     <Fact>
     Public Sub AboutOpensFromOptionsAndOkClosesIt()
         NewWorkingDirectory(Config(Defaults))
-        Start(AddressOf ClickOptions,
-              Sub() MyProject.Forms.frmOptions.cmdAbout.PerformClick(),
-              Sub()
-                  With MyProject.Forms.frmAbout
-                      Assert.True(.Visible)
-                      Assert.NotEmpty(.blah.Text)
-                      Assert.NotNull(.PictureBox1.Image)
-                      .cmdOK.PerformClick()
-                  End With
-              End Sub,
-              Sub()
-                  Assert.False(MyProject.Forms.frmAbout.Visible)
-                  MyProject.Forms.frmOptions.cmdCancel.PerformClick()
-              End Sub)
+        Assert.True(Start(AddressOf ClickOptions,
+                          Sub() MyProject.Forms.frmOptions.cmdAbout.PerformClick(),
+                          Sub()
+                              With MyProject.Forms.frmAbout
+                                  Assert.True(.Visible)
+                                  Assert.NotEmpty(.blah.Text)
+                                  Assert.NotNull(.PictureBox1.Image)
+                                  .cmdOK.PerformClick()
+                              End With
+                          End Sub,
+                          Sub()
+                              Assert.False(MyProject.Forms.frmAbout.Visible)
+                              MyProject.Forms.frmOptions.cmdCancel.PerformClick()
+                          End Sub))
     End Sub
 
     <Theory>
