@@ -24,7 +24,7 @@ Partial Class frmAbout
    Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmAbout))
         Me.cmdOK = New System.Windows.Forms.Button()
-        Me.blah = New System.Windows.Forms.TextBox()
+        Me.txtAbout = New System.Windows.Forms.TextBox()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -38,16 +38,16 @@ Partial Class frmAbout
         Me.cmdOK.Text = "OK"
         Me.cmdOK.UseVisualStyleBackColor = True
         '
-        'blah
+        'txtAbout
         '
-        Me.blah.Location = New System.Drawing.Point(12, 12)
-        Me.blah.Multiline = True
-        Me.blah.Name = "blah"
-        Me.blah.ReadOnly = True
-        Me.blah.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.blah.Size = New System.Drawing.Size(252, 180)
-        Me.blah.TabIndex = 7
-        Me.blah.Text = resources.GetString("blah.Text")
+        Me.txtAbout.Location = New System.Drawing.Point(12, 12)
+        Me.txtAbout.Multiline = True
+        Me.txtAbout.Name = "txtAbout"
+        Me.txtAbout.ReadOnly = True
+        Me.txtAbout.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.txtAbout.Size = New System.Drawing.Size(252, 180)
+        Me.txtAbout.TabIndex = 7
+        Me.txtAbout.Text = resources.GetString("txtAbout.Text")
         '
         'PictureBox1
         '
@@ -64,7 +64,7 @@ Partial Class frmAbout
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(331, 275)
         Me.Controls.Add(Me.PictureBox1)
-        Me.Controls.Add(Me.blah)
+        Me.Controls.Add(Me.txtAbout)
         Me.Controls.Add(Me.cmdOK)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -78,6 +78,6 @@ Partial Class frmAbout
 
     End Sub
     Friend WithEvents cmdOK As System.Windows.Forms.Button
-    Friend WithEvents blah As System.Windows.Forms.TextBox
+    Friend WithEvents txtAbout As System.Windows.Forms.TextBox
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
 End Class

@@ -153,7 +153,7 @@ Public Class JobTests
                           Sub()
                               With MyProject.Forms.frmAbout
                                   Assert.True(.Visible)
-                                  Assert.NotEmpty(.blah.Text)
+                                  Assert.NotEmpty(.txtAbout.Text)
                                   Assert.NotNull(.PictureBox1.Image)
                                   .cmdOK.PerformClick()
                               End With
