@@ -7,7 +7,7 @@ Public Class clsXMLOps
     Public Sub ConfigLoad()
 
         Dim xmlDoc As New System.Xml.XmlDocument
-        Dim strNumber, strAddress, strBlocklLocalInput, strRemoveWallPaper, strPollingInterval, strDisplaySystrayIcon, strCleanUpScript, strPingClient, strPingTimeout, strVNCPort As String
+        Dim strNumber, strAddress, strBlockLocalInput, strRemoveWallPaper, strPollingInterval, strDisplaySystrayIcon, strCleanUpScript, strPingClient, strPingTimeout, strVNCPort As String
 
         'Load the config if it exists, if not create the config.
         Try
@@ -32,7 +32,7 @@ Public Class clsXMLOps
             ' Element names, including "BlocklLocalInput", must match ConfigWriteOptions; a
             ' missing element gives Nothing, so InnerText throws and the Catch ends the load.
             xmlNode = xmlDoc.SelectSingleNode("/Configuration/ConnectionOptions")
-            strBlocklLocalInput = xmlNode("BlocklLocalInput").InnerText
+            strBlockLocalInput = xmlNode("BlocklLocalInput").InnerText
             strRemoveWallPaper = xmlNode("RemoveWallPaper").InnerText
             strPollingInterval = xmlNode("PollingInterval").InnerText
             strDisplaySystrayIcon = xmlNode("DisplaySystrayIcon").InnerText
@@ -43,7 +43,7 @@ Public Class clsXMLOps
 
             'Set the options in frmoptions
 
-            frmOptions.chkBlockLocal.Checked = strBlocklLocalInput
+            frmOptions.chkBlockLocal.Checked = strBlockLocalInput
             ' Text is converted implicitly: "True"/"False" for check boxes, and digits within each
             ' trackbar's Minimum..Maximum, or it throws.
             frmOptions.chkRemoveWallpaper.Checked = strRemoveWallPaper
