@@ -15,8 +15,6 @@ Public Class clsXMLOps
             ' default is always written before it is read.
             If Not System.IO.File.Exists(System.IO.Directory.GetCurrentDirectory & "\config.xml") Then
                 CreateDefaultConfig()
-            Else
-
             End If
             ' With no resolver, external DTDs and entities named in the file are not fetched.
             xmlDoc.XmlResolver = Nothing
